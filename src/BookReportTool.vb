@@ -115,3 +115,77 @@ Public Class ColumnInformation
     End Property
 
 End Class
+
+''' <summary>
+''' Prints DataView as a table: a header band with each column's caption, a line for each row and
+''' a footer band with the page number, on as many pages as the rows need. Heights and column
+''' widths are in inches, measured from the page's margins.
+''' </summary>
+Public Class TabularReport
+    Inherits System.Drawing.Printing.PrintDocument
+
+    Private m_Columns As New List(Of ColumnInformation)
+    Private m_Row As Integer
+    Private m_Page As Integer
+
+    Public Property DataView As DataView
+    Public Property HeaderHeight As Single
+    Public Property FooterHeight As Single
+    Public Property DetailFont As Font
+    Public Property DetailBrush As Brush
+
+    Public Sub ClearColumns()
+        m_Columns.Clear()
+    End Sub
+
+    Public Sub AddColumn(ByVal Column As ColumnInformation)
+        m_Columns.Add(Column)
+    End Sub
+
+    Protected Overrides Sub OnBeginPrint(ByVal e As System.Drawing.Printing.PrintEventArgs)
+        MyBase.OnBeginPrint(e)
+        m_Row = 0
+        m_Page = 0
+    End Sub
+
+    ''' <summary>
+    ''' The page's graphics count in hundredths of an inch.
+    ''' </summary>
+    Protected Overrides Sub OnPrintPage(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        MyBase.OnPrintPage(e)
+        Dim fmt As New StringFormat
+        Dim x As Single = e.MarginBounds.Left
+        Dim y As Single = e.MarginBounds.Top
+        Dim yFooter As Single = e.MarginBounds.Bottom - FooterHeight * 100
+        Dim sngLine As Single
+        m_Page += 1
+
+        For Each col As ColumnInformation In m_Columns
+            fmt.Alignment = col.Alignment
+            e.Graphics.DrawString(If(col.HeaderText, col.Field), If(col.HeaderFont, DetailFont), DetailBrush, New RectangleF(x, y, col.Width * 100, HeaderHeight * 100), fmt)
+            x += col.Width * 100
+        Next
+        y += HeaderHeight * 100
+
+        Do While m_Row < DataView.Count
+            sngLine = 0
+            For Each col As ColumnInformation In m_Columns
+                sngLine = Math.Max(sngLine, If(col.DetailFont, DetailFont).GetHeight(e.Graphics))
+            Next
+            If y + sngLine > yFooter Then Exit Do
+            x = e.MarginBounds.Left
+            For Each col As ColumnInformation In m_Columns
+                fmt.Alignment = col.Alignment
+                e.Graphics.DrawString(CStr(col.GetString(DataView(m_Row)(col.Field))), If(col.DetailFont, DetailFont), DetailBrush, New RectangleF(x, y, col.Width * 100, sngLine), fmt)
+                x += col.Width * 100
+            Next
+            y += sngLine
+            m_Row += 1
+        Loop
+
+        fmt.Alignment = StringAlignment.Center
+        e.Graphics.DrawString("Page " & m_Page, DetailFont, DetailBrush, New RectangleF(e.MarginBounds.Left, yFooter, e.MarginBounds.Width, FooterHeight * 100), fmt)
+        e.HasMorePages = m_Row < DataView.Count
+    End Sub
+
+End Class

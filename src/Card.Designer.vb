@@ -427,7 +427,7 @@ Partial Class Card
         'txtWorkPhone3
         '
         Me.txtWorkPhone3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtWorkPhone3.Location = New System.Drawing.Point(248, 56)
+        Me.txtWorkPhone3.Location = New System.Drawing.Point(72, 56)
         Me.txtWorkPhone3.Name = "txtWorkPhone3"
         Me.txtWorkPhone3.TabIndex = 18
         Me.txtWorkPhone3.Text = ""
@@ -444,7 +444,7 @@ Partial Class Card
         'txtWorkFax
         '
         Me.txtWorkFax.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtWorkFax.Location = New System.Drawing.Point(72, 56)
+        Me.txtWorkFax.Location = New System.Drawing.Point(248, 56)
         Me.txtWorkFax.Name = "txtWorkFax"
         Me.txtWorkFax.TabIndex = 17
         Me.txtWorkFax.Text = ""

@@ -121,7 +121,7 @@ Public Class Card
             End If
 
             ' Uzpildomi laukeliu pavadinimai
-            For i = 1 To 18
+            For i = 0 To 18
                 For j = 1 To 19
                     ' A label is renamed only when its Name equals GetColumns(j), so label names
                     ' must stay equal to the column names.

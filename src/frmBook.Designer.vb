@@ -243,7 +243,7 @@ Partial Class frmBook
         '
         Me.b6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.b6.ForeColor = System.Drawing.SystemColors.Highlight
-        Me.b6.Location = New System.Drawing.Point(194, 20)
+        Me.b6.Location = New System.Drawing.Point(224, 40)
         Me.b6.Name = "b6"
         Me.b6.Size = New System.Drawing.Size(20, 20)
         Me.b6.TabIndex = 20
@@ -254,7 +254,7 @@ Partial Class frmBook
         '
         Me.b5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.b5.ForeColor = System.Drawing.SystemColors.Highlight
-        Me.b5.Location = New System.Drawing.Point(174, 20)
+        Me.b5.Location = New System.Drawing.Point(204, 40)
         Me.b5.Name = "b5"
         Me.b5.Size = New System.Drawing.Size(20, 20)
         Me.b5.TabIndex = 19
@@ -265,7 +265,7 @@ Partial Class frmBook
         '
         Me.b17.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.b17.ForeColor = System.Drawing.SystemColors.Highlight
-        Me.b17.Location = New System.Drawing.Point(164, 20)
+        Me.b17.Location = New System.Drawing.Point(184, 40)
         Me.b17.Name = "b17"
         Me.b17.Size = New System.Drawing.Size(20, 20)
         Me.b17.TabIndex = 18
@@ -541,7 +541,7 @@ Partial Class frmBook
         Me.GroupBox1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.GroupBox1.Location = New System.Drawing.Point(0, 16)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(170, 63)
+        Me.GroupBox1.Size = New System.Drawing.Size(250, 63)
         Me.GroupBox1.TabIndex = 43
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "First Letter"
@@ -559,7 +559,7 @@ Partial Class frmBook
         '
         Me.All.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.All.ForeColor = System.Drawing.SystemColors.Highlight
-        Me.All.Location = New System.Drawing.Point(64, 20)
+        Me.All.Location = New System.Drawing.Point(256, 56)
         Me.All.Name = "All"
         Me.All.Size = New System.Drawing.Size(20, 20)
         Me.All.TabIndex = 10
@@ -597,6 +597,7 @@ Partial Class frmBook
         '
         'Splitter1
         '
+        Me.Splitter1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Splitter1.Location = New System.Drawing.Point(0, 101)
         Me.Splitter1.Name = "Splitter1"
         Me.Splitter1.Size = New System.Drawing.Size(525, 3)

@@ -514,7 +514,7 @@ Public Class frmBook
     ''' <summary>
     ''' Enter in the search box runs Find.
     ''' </summary>
-    Private Sub txtFind_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtFind_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFind.KeyDown
         If e.KeyValue = Keys.Enter Then
             btnFind.PerformClick()
         End If

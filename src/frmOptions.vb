@@ -179,7 +179,7 @@ Public Class frmOptions
         Dim buffer As String
         Dim btmp As Boolean
         Dim i As Integer
-        For i = 1 To 18
+        For i = 0 To 18
             If Me.lstColumns.GetSelected(i) = True Then Exit For
         Next
         If i > 18 Then i = 18
