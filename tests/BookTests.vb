@@ -41,7 +41,7 @@ Imports System.IO
         f.btnFind.PerformClick()
         Assert.AreEqual({"Brown"}, Listed(f, "LastName"))
         f.txtFind.Text = "Be"
-        Press(f.txtFind, Keys.Enter)
+        Raise(f.txtFind, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.AreEqual({"Baker"}, Listed(f, "LastName"))
     End Sub
 
@@ -66,5 +66,112 @@ Imports System.IO
         Assert.AreEqual("Book", f.DG1.CaptionText)
         Assert.AreEqual({"Adams"}, Listed(f, "LastName"))
         Assert.IsTrue(f.btnNew.Enabled)
+    End Sub
+
+    <Test()> Public Sub DeleteRemovesTheSelectedRow()
+        AddContact("Adams", "Ann")
+        AddContact("Allen", "Al")
+        Dim f As frmBook = OpenBook()
+        Assert.AreEqual("Select a row, please!", Modal(AddressOf f.btnDelete.PerformClick))
+        Assert.AreEqual(2, Query("select * from Book").Rows.Count)
+        f.DG1.Select(1)
+        f.btnDelete.PerformClick()
+        Assert.AreEqual({"Adams"}, Listed(f, "LastName"))
+        Assert.AreEqual({"Adams"}, Query("select LastName from Book").Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray())
+    End Sub
+
+    <Test()> Public Sub DoneSavesChangedAndAddedBookRows()
+        AddContact("Adams", "Ann")
+        Dim f As frmBook = OpenBook()
+        Dim dt As DataTable = CType(f.DG1.DataSource, DataSet).Tables(0)
+        dt.Rows(0)("FirstName") = "Anna"
+        Dim row As DataRow = dt.NewRow()
+        row("LastName") = "Avery"
+        dt.Rows.Add(row)
+        f.btnUpdate.PerformClick()
+        Assert.AreEqual("Anna", Query("select FirstName from Book where LastName = 'Adams'").Rows(0)(0))
+        Assert.AreEqual(1, Query("select * from Book where LastName = 'Avery'").Rows.Count)
+    End Sub
+
+    <Test()> Public Sub DoneSavesChangedAndAddedSpecialRows()
+        Query("insert into Special values ('Police', '112', 'Emergency')")
+        Dim f As frmBook = OpenBook()
+        f.btnSpecial.PerformClick()
+        Dim dt As DataTable = CType(f.DG1.DataSource, DataSet).Tables(0)
+        dt.Rows(0)("Phone") = "911"
+        dt.Rows.Add("Doctor", "03", "Night")
+        f.btnUpdate.PerformClick()
+        Assert.AreEqual("911", Query("select Phone from Special where Name = 'Police'").Rows(0)(0))
+        Assert.AreEqual("Night", Query("select Description from Special where Name = 'Doctor'").Rows(0)(0))
+    End Sub
+
+    <Test()> Public Sub NewCardInsertsFilledContactsOnly()
+        Dim f As frmBook = OpenBook()
+        f.btnNew.PerformClick()
+        Dim c As Card = Application.OpenForms.OfType(Of Card).Single()
+        c.txtLastName.Text = "Avery"
+        c.txtWorkFax.Text = "555-9"
+        c.btnOK.PerformClick()
+        Assert.AreEqual("", c.txtLastName.Text)
+        c.btnOK.PerformClick()
+        Assert.AreEqual(1, Query("select * from Book").Rows.Count)
+        Assert.AreEqual("555-9", Query("select WorkFax from Book where LastName = 'Avery'").Rows(0)(0))
+        c.Close()
+        Application.DoEvents()
+        Assert.AreEqual({"Avery"}, Listed(f, "LastName"))
+    End Sub
+
+    <Test()> Public Sub EditOpensTheSelectedContactAndSavesIt()
+        AddContact("Adams", "Ann")
+        AddContact("Allen", "Al")
+        Dim f As frmBook = OpenBook()
+        Assert.AreEqual("Select a row, please!", Modal(AddressOf f.btnEdit.PerformClick))
+        f.DG1.Select(1)
+        Dim sFirst As String = Nothing
+        Modal(AddressOf f.btnEdit.PerformClick, Sub(dlg)
+                                                    Dim c As Card = CType(dlg, Card)
+                                                    sFirst = c.txtFirstName.Text
+                                                    c.txtCity.Text = "Oslo"
+                                                    c.btnOK.PerformClick()
+                                                End Sub)
+        Assert.AreEqual("Al", sFirst)
+        Assert.AreEqual("Oslo", Query("select City from Book where LastName = 'Allen'").Rows(0)(0))
+        Assert.IsNull(Application.OpenForms.OfType(Of Card).FirstOrDefault())
+    End Sub
+
+    <Test()> Public Sub DoubleClickOnACellOpensThatContact()
+        AddContact("Adams", "Ann")
+        AddContact("Allen", "Al")
+        Dim f As frmBook = OpenBook()
+        Dim cell As Rectangle = f.DG1.GetCellBounds(1, 1)
+        Dim box As TextBox = CType(f.DG1.TableStyles(0).GridColumnStyles(1), DataGridTextBoxColumn).TextBox
+        Raise(f.DG1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0))
+        Dim sLast As String = Nothing
+        Modal(Sub() Raise(box, "OnDoubleClick", EventArgs.Empty), Sub(dlg)
+                                                                       sLast = CType(dlg, Card).txtLastName.Text
+                                                                       dlg.Close()
+                                                                   End Sub)
+        Assert.AreEqual("Allen", sLast)
+    End Sub
+
+    <Test()> Public Sub TrayHidesAndRestoresTheWindow()
+        Dim f As New frmBook
+        f.WindowState = FormWindowState.Minimized
+        f.Show()
+        Application.DoEvents()
+        Assert.IsFalse(f.Visible)
+        f.NotifyMenu.MenuItems(0).PerformClick()
+        Assert.IsTrue(f.Visible)
+        Assert.AreEqual(FormWindowState.Normal, f.WindowState)
+        f.NotifyMenu.MenuItems(1).PerformClick()
+        Assert.IsTrue(f.IsDisposed)
+    End Sub
+
+    <Test()> Public Sub AboutOpensAndItsButtonClosesIt()
+        Dim f As frmBook = OpenBook()
+        f.Button1.PerformClick()
+        Dim a As frmAbout = Application.OpenForms.OfType(Of frmAbout).Single()
+        a.btnOK.PerformClick()
+        Assert.IsTrue(a.IsDisposed)
     End Sub
 End Class

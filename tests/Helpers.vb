@@ -84,8 +84,11 @@ Public MustInherit Class FormTest
         Return sSeen
     End Function
 
-    Protected Shared Sub Press(ByVal c As Control, ByVal k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    ''' <summary>
+    ''' Raises a control's event as a user's key, mouse or click would, through its On... method.
+    ''' </summary>
+    Protected Shared Sub Raise(ByVal c As Control, ByVal sMethod As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(sMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
     ''' <summary>
