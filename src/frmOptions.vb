@@ -89,11 +89,11 @@ Public Class frmOptions
         Dim frmFont As Font
         If rbBold.Checked Then
             ' CInt rounds the NumericUpDown value, so fractional sizes are lost.
-            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Text), FontStyle.Bold)
+            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Bold)
         ElseIf rbItalic.Checked Then
-            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Text), FontStyle.Italic)
+            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Italic)
         ElseIf rbRegular.Checked Then
-            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Text), FontStyle.Regular)
+            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Regular)
         End If
         DG1.Font = frmFont
         DG1.Refresh()
@@ -177,7 +177,7 @@ Public Class frmOptions
 
     Private Sub btnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUp.Click
         Dim buffer As String
-        Dim btmp As Boolean
+        Dim btmp, bOther As Boolean
         Dim i As Integer
         For i = 0 To 18
             If Me.lstColumns.GetSelected(i) = True Then Exit For
@@ -185,13 +185,14 @@ Public Class frmOptions
         If i > 18 Then i = 18
         ' The first item cannot move further up.
         If i > 0 Then
+            ' Moving item text does not move its check mark, so the check states are swapped as
+            ' well, both read before the move. A CheckState that is not Unchecked becomes True.
+            btmp = lstColumns.GetItemCheckState(i)
+            bOther = lstColumns.GetItemCheckState(i - 1)
             buffer = Me.lstColumns.Items.Item(i)
             Me.lstColumns.Items.Item(i) = Me.lstColumns.Items.Item(i - 1)
             Me.lstColumns.Items.Item(i - 1) = buffer
-            ' Moving item text does not move its check mark, so the check states are swapped as
-            ' well. A CheckState that is not Unchecked becomes True.
-            btmp = lstColumns.GetItemCheckState(i)
-            lstColumns.SetItemChecked(i, lstColumns.GetItemCheckState(i - 1))
+            lstColumns.SetItemChecked(i, bOther)
             lstColumns.SetItemChecked(i - 1, btmp)
             ' Keeps the moved column selected so repeated clicks keep moving it.
             lstColumns.SetSelected(i - 1, True)
@@ -200,7 +201,7 @@ Public Class frmOptions
 
     Private Sub btnDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown.Click
         Dim buffer As String
-        Dim btmp As Boolean
+        Dim btmp, bOther As Boolean
         Dim i As Integer
         i = Me.lstColumns.Items.Count
         For i = 0 To 18
@@ -209,11 +210,12 @@ Public Class frmOptions
         If i > 18 Then i = 0
         ' The last item cannot move further down.
         If i < 18 Then
+            btmp = lstColumns.GetItemCheckState(i)
+            bOther = lstColumns.GetItemCheckState(i + 1)
             buffer = Me.lstColumns.Items.Item(i)
             Me.lstColumns.Items.Item(i) = Me.lstColumns.Items.Item(i + 1)
             Me.lstColumns.Items.Item(i + 1) = buffer
-            btmp = lstColumns.GetItemCheckState(i)
-            lstColumns.SetItemChecked(i, lstColumns.GetItemCheckState(i + 1))
+            lstColumns.SetItemChecked(i, bOther)
             lstColumns.SetItemChecked(i + 1, btmp)
             lstColumns.SetSelected(i + 1, True)
         End If
@@ -229,6 +231,8 @@ Public Class frmOptions
         For i = 0 To 18
             fullCol = CType(lstColumns.Items.Item(i), String)
             If lstColumns.GetSelected(i) = True Then
+                ' Mono keeps a check mark with the item's old text, so it is set again on the new one.
+                Dim bChecked As Boolean = lstColumns.GetItemChecked(i)
                 ' An empty alias removes any existing "[Alias]".
                 If txtNick.Text <> "" Then
                     iStart = InStr(fullCol, "[")
@@ -245,6 +249,7 @@ Public Class frmOptions
                         lstColumns.Items.Item(i) = fullCol.Trim
                     End If
                 End If
+                lstColumns.SetItemChecked(i, bChecked)
                 ' Width is stored by list position (i + 1), not by column name.
                 iColWidth(i + 1) = txtWidth.Text
                 txtNick.Text = ""
