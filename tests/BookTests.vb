@@ -174,4 +174,15 @@ Imports System.IO
         a.btnOK.PerformClick()
         Assert.IsTrue(a.IsDisposed)
     End Sub
+
+    <Test()> Public Sub LetterButtonsLieApartInsideTheirBox()
+        Dim f As New frmBook
+        Dim letters As List(Of Control) = f.GroupBox1.Controls.Cast(Of Control).ToList()
+        For Each b As Control In letters
+            Assert.IsTrue(f.GroupBox1.ClientRectangle.Contains(b.Bounds), b.Text)
+            Assert.IsFalse(letters.Any(Function(o) o IsNot b AndAlso o.Bounds.IntersectsWith(b.Bounds)), b.Text)
+        Next
+        Assert.IsFalse(f.All.Bounds.IntersectsWith(f.GroupBox1.Bounds))
+        Assert.AreEqual(DockStyle.Top, f.Splitter1.Dock)
+    End Sub
 End Class
