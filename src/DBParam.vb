@@ -22,7 +22,8 @@ Public Class DBParam
         Dim ini As New Dictionary(Of String, String)
         If IO.File.Exists(sIniPath) Then
             For Each sLine As String In IO.File.ReadAllLines(sIniPath)
-                If sLine.IndexOf("=") > 0 Then ini(sLine.Substring(0, sLine.IndexOf("="))) = sLine.Substring(sLine.IndexOf("=") + 1)
+                Dim iEq As Integer = sLine.IndexOf("=")
+                If iEq > 0 Then ini(sLine.Substring(0, iEq)) = sLine.Substring(iEq + 1)
             Next
         End If
         For i As Integer = 0 To 19
