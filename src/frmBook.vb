@@ -244,7 +244,7 @@ Public Class frmBook
             Else
                 da = New OleDbDataAdapter("select * from Special", cn)
             End If
-            cb = New OleDbCommandBuilder()
+            cb = New OleDbCommandBuilder(da)
             ds = New DataSet
             ' The table is named after the caption, so "Book" or "Special" stays the name that
             ' later code checks.
@@ -325,7 +325,7 @@ Public Class frmBook
                 Else
                     da = New OleDbDataAdapter("select * from Special", cn)
                 End If
-                cb = New OleDbCommandBuilder()
+                cb = New OleDbCommandBuilder(da)
                 ds = New DataSet
                 da.Fill(ds)
                 DG1.SetDataBinding(ds, ds.Tables(0).TableName)

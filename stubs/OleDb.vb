@@ -127,9 +127,6 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbCommandBuilder
         Private Inner As SqliteCommandBuilder
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal da As OleDbDataAdapter)
             Inner = New SqliteCommandBuilder(da.Inner)
         End Sub

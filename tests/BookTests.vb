@@ -78,6 +78,20 @@ Imports System.IO
         f.btnDelete.PerformClick()
         Assert.AreEqual({"Adams"}, Listed(f, "LastName"))
         Assert.AreEqual({"Adams"}, Query("select LastName from Book").Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray())
+        CType(f.DG1.DataSource, DataSet).Tables(0).Rows(0)("FirstName") = "Anna"
+        f.btnUpdate.PerformClick()
+        Assert.AreEqual("Anna", Query("select FirstName from Book").Rows(0)(0), "Done after a delete")
+    End Sub
+
+    <Test()> Public Sub DeleteRemovesSpecialRowsByTheirName()
+        Query("insert into Special values ('Police', '112', 'Emergency')")
+        Query("insert into Special values ('Doctor', '03', 'Night')")
+        Dim f As frmBook = OpenBook()
+        f.btnSpecial.PerformClick()
+        f.DG1.Select(0)
+        f.btnDelete.PerformClick()
+        Assert.AreEqual({"Doctor"}, Listed(f, "Name"))
+        Assert.AreEqual(1, Query("select * from Special").Rows.Count)
     End Sub
 
     <Test()> Public Sub DoneSavesChangedAndAddedBookRows()
