@@ -149,8 +149,8 @@ Public Class Card
         Dim nStream As New System.IO.MemoryStream(bArray)
 
         Try
+            ' The image reads from its stream for as long as it lives, so the stream stays open.
             pctBox1.Image = Image.FromStream(nStream)
-            nStream.Close()
         Catch
             nStream.Close()
         End Try
@@ -283,14 +283,14 @@ Public Class Card
             cn.Open()
             cmd = cn.CreateCommand
             cmd.CommandText = "update Book set Picture=Null where ID=?"
-            ' An empty ID makes CInt throw; the Catch only closes the connection, so the shown
-            ' picture stays.
+            ' An empty ID makes CInt throw; the Catch shows the error and the shown picture stays.
             cmd.Parameters.AddWithValue("@ID", CInt(txtID.Text))
             cmd.ExecuteNonQuery()
             cn.Close()
             pctBox1.Image = Nothing
         Catch ex As Exception
             cn.Close()
+            MessageBox.Show(Err.Description)
         End Try
     End Sub
 
@@ -315,14 +315,15 @@ Public Class Card
 
     Private Sub SavePct(Optional ByVal ID As Integer = -1)
         'issaugomas paveiksliukas i DB
+        ' Its own connection, so the caller's open one in the shared field is still closed there.
+        Dim cn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\PhoneBook.mdb;")
         Try
             Dim nStream As New System.IO.MemoryStream
             ' RawFormat keeps the format the image was loaded in, so a JPEG is stored as JPEG.
             pctBox1.Image.Save(nStream, pctBox1.Image.RawFormat)
-            Dim bArray() As Byte = nStream.GetBuffer
+            Dim bArray() As Byte = nStream.ToArray
             nStream.Close()
 
-            cn = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\PhoneBook.mdb;")
             cn.Open()
 
             cmd = cn.CreateCommand
@@ -365,7 +366,7 @@ Public Class Card
                 End If
                 ' If the dialog is cancelled, sPath stays Nothing, Save throws and the Catch drops
                 ' it, so no file is written.
-                pctBox1.Image.Save(sPath)
+                pctBox1.Image.Save(sPath, New Imaging.ImageFormat() {Imaging.ImageFormat.Bmp, Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Gif}(SaveFileDialog1.FilterIndex - 1))
             End If
         Catch
             Exit Sub

@@ -127,7 +127,7 @@ Public Class frmBook
             ds = New DataSet
             da.Fill(ds, "Book")
             ' Index of the last row read from the database, or -1 for an empty result. btnUpdate's
-            ' insert loop starts at this index.
+            ' insert loop starts after this index.
             iRowCount = ds.Tables(0).Rows.Count - 1
             DG1.SetDataBinding(ds, "Book")
             DG1.CaptionText = "Book"
@@ -176,7 +176,7 @@ Public Class frmBook
             btnNew.Enabled = False
             btnEdit.Enabled = False
         Catch
-            ' nothing
+            MessageBox.Show(Err.Description)
         Finally
             If cn Is Nothing = False Then
                 If cn.State > 0 Then
@@ -249,6 +249,7 @@ Public Class frmBook
             ' The table is named after the caption, so "Book" or "Special" stays the name that
             ' later code checks.
             da.Fill(ds, DG1.CaptionText)
+            iRowCount = ds.Tables(0).Rows.Count - 1
 
             DG1.SetDataBinding(ds, ds.Tables(0).TableName)
         Catch
@@ -282,14 +283,13 @@ Public Class frmBook
                 cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\PhoneBook.mdb;")
                 cn.Open()
 
-                For a = iRowCount To ds.Tables(0).Rows.Count - 1
+                For a = iRowCount + 1 To ds.Tables(0).Rows.Count - 1
                     sValues = ""
                     sCol = ""
                     Dim aValues As New List(Of Object)
                     If DG1.CaptionText = "Book" Then
-                        ' Book rows copy grid columns 0 to 18 (19 columns); Special rows copy
-                        ' columns 0 to 2.
-                        iEndCol = 18
+                        ' Book rows copy every grid column; Special rows copy columns 0 to 2.
+                        iEndCol = ds.Tables(0).Columns.Count - 1
                     Else
                         iEndCol = 2
                     End If
@@ -321,13 +321,17 @@ Public Class frmBook
                 iRowCount = a - 1
 
                 If DG1.CaptionText = "Book" Then
-                    da = New OleDbDataAdapter("select " & sColumnsToSelect & " from " & ds.Tables(0).TableName & " where LastName LIKE '" & sButton & "%'", cn)
+                    If sButton = "All" Or sButton = "" Then
+                        da = New OleDbDataAdapter("select " & sColumnsToSelect & " from Book", cn)
+                    Else
+                        da = New OleDbDataAdapter("select " & sColumnsToSelect & " from " & ds.Tables(0).TableName & " where LastName LIKE '" & sButton & "%'", cn)
+                    End If
                 Else
                     da = New OleDbDataAdapter("select * from Special", cn)
                 End If
                 cb = New OleDbCommandBuilder(da)
                 ds = New DataSet
-                da.Fill(ds)
+                da.Fill(ds, DG1.CaptionText)
                 DG1.SetDataBinding(ds, ds.Tables(0).TableName)
                 DG1.CaptionText = ds.Tables(0).TableName
             Catch
@@ -448,6 +452,7 @@ Public Class frmBook
             cb = New OleDbCommandBuilder(da)
             ds = New DataSet
             da.Fill(ds, sTable)
+            iRowCount = ds.Tables(0).Rows.Count - 1
             DG1.SetDataBinding(ds, sTable)
             DG1.CaptionText = sTable
             ColEdit()

@@ -163,6 +163,7 @@ Public Class frmOptions
         Dim frmColor As Integer
         Dim frmCol As System.Drawing.Color
         frmColor = clrDlg.ShowDialog(Me)
+        If frmColor <> DialogResult.OK Then Exit Sub
         frmCol = Me.clrDlg.Color
         DG1.AlternatingBackColor = frmCol
     End Sub
@@ -182,8 +183,8 @@ Public Class frmOptions
         For i = 0 To 18
             If Me.lstColumns.GetSelected(i) = True Then Exit For
         Next
-        If i > 18 Then i = 18
-        ' The first item cannot move further up.
+        If i > 18 Then i = 0
+        ' The first item, or none, cannot move further up.
         If i > 0 Then
             ' Moving item text does not move its check mark, so the check states are swapped as
             ' well, both read before the move. A CheckState that is not Unchecked becomes True.
@@ -207,8 +208,8 @@ Public Class frmOptions
         For i = 0 To 18
             If Me.lstColumns.GetSelected(i) = True Then Exit For
         Next
-        If i > 18 Then i = 0
-        ' The last item cannot move further down.
+        If i > 18 Then i = 18
+        ' The last item, or none, cannot move further down.
         If i < 18 Then
             btmp = lstColumns.GetItemCheckState(i)
             bOther = lstColumns.GetItemCheckState(i + 1)

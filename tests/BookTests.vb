@@ -107,6 +107,25 @@ Imports System.IO
         Assert.AreEqual(1, Query("select * from Book where LastName = 'Avery'").Rows.Count)
     End Sub
 
+    <Test()> Public Sub DoneWhoseUpdateFailsInsertsTheNewRowsOnceAndKeepsTheList()
+        AddContact("Adams", "Ann")
+        AddContact("Brown", "Bob")
+        Dim f As frmBook = OpenBook()
+        f.All.PerformClick()
+        ' Another copy of the program changes Brown first, so the grid's own update of that row fails.
+        Query("update Book set FirstName = 'Ben' where LastName = 'Brown'")
+        Dim dt As DataTable = CType(f.DG1.DataSource, DataSet).Tables(0)
+        dt.Rows(1)("FirstName") = "Bobby"
+        Dim row As DataRow = dt.NewRow()
+        row("LastName") = "Clark"
+        row("WorkPhone3") = "555-3"
+        dt.Rows.Add(row)
+        Assert.IsNull(Modal(AddressOf f.btnUpdate.PerformClick))
+        Assert.AreEqual("Book", f.DG1.CaptionText)
+        Assert.AreEqual({"Adams", "Brown", "Clark"}, Listed(f, "LastName"))
+        Assert.AreEqual("555-3", Query("select WorkPhone3 from Book where LastName = 'Clark'").Rows(0)(0))
+    End Sub
+
     <Test()> Public Sub DoneSavesChangedAndAddedSpecialRows()
         Query("insert into Special values ('Police', '112', 'Emergency')")
         Dim f As frmBook = OpenBook()

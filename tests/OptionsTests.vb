@@ -46,9 +46,11 @@ Imports System.IO
         Assert.AreEqual(14, opt.DG1.Font.Size)
         opt.rbItalic.Checked = True
         Assert.AreEqual(FontStyle.Italic, opt.DG1.Font.Style)
+        Modal(AddressOf opt.btnColor.PerformClick, Sub(d) Answer(d, "Cancel"))
+        Assert.AreEqual(Color.FromArgb(240, 240, 255).ToArgb(), opt.DG1.AlternatingBackColor.ToArgb(), "Cancel")
         Modal(AddressOf opt.btnColor.PerformClick, Sub(d)
                                                        opt.clrDlg.Color = Color.Red
-                                                       d.Close()
+                                                       Answer(d, "OK")
                                                    End Sub)
         Assert.AreEqual(Color.Red.ToArgb(), opt.DG1.AlternatingBackColor.ToArgb())
         opt.btnOK.PerformClick()
@@ -62,6 +64,7 @@ Imports System.IO
         Dim f As frmBook = OpenBook()
         Dim opt As frmOptions = OpenOptions(f)
         opt.tabOptions.SelectedTab = opt.tbBookShowColumns
+        opt.btnUp.PerformClick()
         opt.lstColumns.SetSelected(0, True)
         opt.btnUp.PerformClick()
         Assert.AreEqual("Cellular", opt.lstColumns.Items(0))
