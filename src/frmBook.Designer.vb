@@ -46,7 +46,7 @@ Partial Class frmBook
     Friend WithEvents DG1 As System.Windows.Forms.DataGrid
     Friend WithEvents b22 As System.Windows.Forms.Button
     Friend WithEvents b23 As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnAbout As System.Windows.Forms.Button
     Friend WithEvents b24 As System.Windows.Forms.Button
     Friend WithEvents b25 As System.Windows.Forms.Button
     Friend WithEvents btnOptions As System.Windows.Forms.Button
@@ -96,7 +96,7 @@ Partial Class frmBook
         Me.DG1 = New System.Windows.Forms.DataGrid
         Me.b22 = New System.Windows.Forms.Button
         Me.b23 = New System.Windows.Forms.Button
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnAbout = New System.Windows.Forms.Button
         Me.b24 = New System.Windows.Forms.Button
         Me.b25 = New System.Windows.Forms.Button
         Me.btnOptions = New System.Windows.Forms.Button
@@ -440,16 +440,16 @@ Partial Class frmBook
         Me.b23.Tag = "23"
         Me.b23.Text = "S"
         '
-        'Button1
+        'btnAbout
         '
-        Me.Button1.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.ForeColor = System.Drawing.Color.Orange
-        Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(420, 16)
-        Me.Button1.TabIndex = 39
-        Me.Button1.Text = "PhoneBook v1.0 # Copyright (c) 2001, J. Doe"
+        Me.btnAbout.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.btnAbout.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnAbout.ForeColor = System.Drawing.Color.Orange
+        Me.btnAbout.Image = CType(resources.GetObject("btnAbout.Image"), System.Drawing.Image)
+        Me.btnAbout.Name = "btnAbout"
+        Me.btnAbout.Size = New System.Drawing.Size(420, 16)
+        Me.btnAbout.TabIndex = 39
+        Me.btnAbout.Text = "PhoneBook v1.0 # Copyright (c) 2001, J. Doe"
         '
         'b24
         '
@@ -568,7 +568,7 @@ Partial Class frmBook
         '
         'Panel2
         '
-        Me.Panel2.Controls.Add(Me.Button1)
+        Me.Panel2.Controls.Add(Me.btnAbout)
         Me.Panel2.Location = New System.Drawing.Point(0, 81)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(528, 24)

@@ -469,7 +469,7 @@ Public Class frmBook
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click
         Dim frmA As New frmAbout
         frmA.Show()
     End Sub

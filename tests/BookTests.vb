@@ -202,7 +202,7 @@ Imports System.IO
 
     <Test()> Public Sub AboutOpensAndItsButtonClosesIt()
         Dim f As frmBook = OpenBook()
-        f.Button1.PerformClick()
+        f.btnAbout.PerformClick()
         Dim a As frmAbout = Application.OpenForms.OfType(Of frmAbout).Single()
         a.btnOK.PerformClick()
         Assert.IsTrue(a.IsDisposed)
