@@ -20,7 +20,7 @@ Public Class Card
     Private cmd As OleDb.OleDbCommand
 
     ''' <summary>
-    ''' Order must match sControlNames and sLblNames index for index: column i is read into, and
+    ''' Order must match txtFields and lblFields index for index: column i is read into, and
     ''' saved from, text box i. Reordering one array without the others swaps fields.
     ''' </summary>
     Private sColumnNames() As String = {"Cellular", _
@@ -45,57 +45,57 @@ Public Class Card
     ''' <summary>
     ''' Sized 0 to 19, but only slots 0 to 18 are filled, one per column name.
     ''' </summary>
-    Private sControlNames(19) As TextBox
-    Private sLblNames(19) As Label
+    Private txtFields(19) As TextBox
+    Private lblFields(19) As Label
     Private sPath As String
 
     Sub SetTxtBoxes()
         'Set text boxes into array
-        sControlNames(0) = txtCellular
-        sControlNames(1) = txtCity
-        sControlNames(2) = txtCountry
-        sControlNames(3) = txtDescription
-        sControlNames(4) = txtEmail
-        sControlNames(5) = txtFirstName
-        sControlNames(6) = txtHomeFax
-        sControlNames(7) = txtHomePage
-        sControlNames(8) = txtHomePhone1
-        sControlNames(9) = txtHomePhone2
-        sControlNames(10) = txtHomePhone3
-        sControlNames(11) = txtState
-        sControlNames(12) = txtLastName
-        sControlNames(13) = txtPostCode
-        sControlNames(14) = txtStreet
-        sControlNames(15) = txtWorkFax
-        sControlNames(16) = txtWorkPhone1
-        sControlNames(17) = txtWorkPhone2
-        sControlNames(18) = txtWorkPhone3
+        txtFields(0) = txtCellular
+        txtFields(1) = txtCity
+        txtFields(2) = txtCountry
+        txtFields(3) = txtDescription
+        txtFields(4) = txtEmail
+        txtFields(5) = txtFirstName
+        txtFields(6) = txtHomeFax
+        txtFields(7) = txtHomePage
+        txtFields(8) = txtHomePhone1
+        txtFields(9) = txtHomePhone2
+        txtFields(10) = txtHomePhone3
+        txtFields(11) = txtState
+        txtFields(12) = txtLastName
+        txtFields(13) = txtPostCode
+        txtFields(14) = txtStreet
+        txtFields(15) = txtWorkFax
+        txtFields(16) = txtWorkPhone1
+        txtFields(17) = txtWorkPhone2
+        txtFields(18) = txtWorkPhone3
 
         'Set labels into array
-        sLblNames(0) = Cellular
-        sLblNames(1) = City
-        sLblNames(2) = Country
-        sLblNames(3) = Description
-        sLblNames(4) = Email
-        sLblNames(5) = FirstName
-        sLblNames(6) = HomeFax
-        sLblNames(7) = HomePage
-        sLblNames(8) = HomePhone1
-        sLblNames(9) = HomePhone2
-        sLblNames(10) = HomePhone3
-        sLblNames(11) = State_Province
-        sLblNames(12) = LastName
-        sLblNames(13) = PostCode
-        sLblNames(14) = StreetAddress
-        sLblNames(15) = WorkFax
-        sLblNames(16) = WorkPhone1
-        sLblNames(17) = WorkPhone2
-        sLblNames(18) = WorkPhone3
+        lblFields(0) = Cellular
+        lblFields(1) = City
+        lblFields(2) = Country
+        lblFields(3) = Description
+        lblFields(4) = Email
+        lblFields(5) = FirstName
+        lblFields(6) = HomeFax
+        lblFields(7) = HomePage
+        lblFields(8) = HomePhone1
+        lblFields(9) = HomePhone2
+        lblFields(10) = HomePhone3
+        lblFields(11) = State_Province
+        lblFields(12) = LastName
+        lblFields(13) = PostCode
+        lblFields(14) = StreetAddress
+        lblFields(15) = WorkFax
+        lblFields(16) = WorkPhone1
+        lblFields(17) = WorkPhone2
+        lblFields(18) = WorkPhone3
     End Sub
 
 
     Private Sub Card_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim PhoneBookUserControll As New DBParam
+        Dim DB As New DBParam
         Dim i As Integer
         Dim j As Integer
 
@@ -112,7 +112,7 @@ Public Class Card
                 For i = 0 To sColumnNames.Length - 1
                     ' A Null field leaves its box unchanged; Rows(0) assumes the ID matched a row.
                     If Not IsDBNull(ds.Tables(0).Rows(0)(sColumnNames(i))) Then
-                        sControlNames(i).Text = CStr(ds.Tables(0).Rows(0)(sColumnNames(i)))
+                        txtFields(i).Text = CStr(ds.Tables(0).Rows(0)(sColumnNames(i)))
                     End If
                 Next
 
@@ -125,8 +125,8 @@ Public Class Card
                 For j = 1 To 19
                     ' A label is renamed only when its Name equals GetColumns(j), so label names
                     ' must stay equal to the column names.
-                    If sLblNames(i).Name = PhoneBookUserControll.GetColumns(j) And sLblNames(i).Name <> PhoneBookUserControll.GetColumnNicks(j) Then
-                        sLblNames(i).Text = PhoneBookUserControll.GetColumnNicks(j)
+                    If lblFields(i).Name = DB.GetColumns(j) And lblFields(i).Name <> DB.GetColumnNicks(j) Then
+                        lblFields(i).Text = DB.GetColumnNicks(j)
                     End If
                 Next
             Next
@@ -176,7 +176,7 @@ Public Class Card
                     End If
                     ' Update writes every column, so a cleared box stores an empty string rather
                     ' than keeping the old value.
-                    sValues.Add(sControlNames(i).Text)
+                    sValues.Add(txtFields(i).Text)
                 Next
                 If sSql <> "" Then
                     sSql = "update Book set " & sSql & " where ID=?"
@@ -188,7 +188,7 @@ Public Class Card
                     ' Insert lists only non-empty boxes. With just FirstName and City filled, the
                     ' text is "insert into Book (City, FirstName) values (?, ?)". If every box is
                     ' empty, sSql stays empty and nothing is run.
-                    If sControlNames(i).Text <> "" Then
+                    If txtFields(i).Text <> "" Then
                         If sSql = "" Then
                             sSql = sColumnNames(i)
                             sSql2 = "?"
@@ -196,7 +196,7 @@ Public Class Card
                             sSql = sSql & ", " & sColumnNames(i)
                             sSql2 = sSql2 & ", ?"
                         End If
-                        sValues.Add(sControlNames(i).Text)
+                        sValues.Add(txtFields(i).Text)
                     End If
                 Next
                 If sSql <> "" Then
@@ -246,7 +246,7 @@ Public Class Card
                 Me.Close()
             Else
                 For i = 0 To 18
-                    sControlNames(i).Text = ""
+                    txtFields(i).Text = ""
                 Next
                 pctBox1.Image = Nothing
             End If
