@@ -52,9 +52,8 @@ Public Class frmOptions
         ' maps to DB position i + 1.
         For i = 1 To 19
             newCol = DB.GetColumns()(i)
-            ' VB compares left to right, so this reads "name differs from alias and alias is not
-            ' empty"; only then is the alias shown as "Name [Alias]".
-            If newCol = DB.GetColumnNicks()(i) = False And DB.GetColumnNicks()(i) = "" = False Then newCol = newCol & " [" & DB.GetColumnNicks()(i) & "]"
+            ' Only an alias that is set and differs from the name is shown, as "Name [Alias]".
+            If newCol <> DB.GetColumnNicks()(i) And DB.GetColumnNicks()(i) <> "" Then newCol = newCol & " [" & DB.GetColumnNicks()(i) & "]"
             If DB.GetCheckedColumns()(i) = 1 Then
                 lstColumns.Items.Add(newCol, True)
             Else
@@ -86,16 +85,16 @@ Public Class frmOptions
     End Sub
 
     Private Sub SetFont()
-        Dim frmFont As Font
+        Dim newFont As Font
         If rbBold.Checked Then
             ' CInt rounds the NumericUpDown value, so fractional sizes are lost.
-            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Bold)
+            newFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Bold)
         ElseIf rbItalic.Checked Then
-            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Italic)
+            newFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Italic)
         ElseIf rbRegular.Checked Then
-            frmFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Regular)
+            newFont = New Font(cmbFont.Text, CInt(txtFontSize.Value), FontStyle.Regular)
         End If
-        DG1.Font = frmFont
+        DG1.Font = newFont
         DG1.Refresh()
     End Sub
 
@@ -121,8 +120,8 @@ Public Class frmOptions
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         On Error Resume Next
         Dim i As Integer
-        Dim engLen As Integer
-        Dim rusLen As Integer
+        Dim iStart As Integer
+        Dim iNickLen As Integer
         Dim fullCol As String
         Dim newCol() As String = New String(18) {}
         Dim nickCol() As String = New String(18) {}
@@ -137,11 +136,11 @@ Public Class frmOptions
             fullCol = lstColumns.Items.Item(i)
             ' Splits "Name [Alias]". For "Phone [Tel]" (length 11), InStr gives 7, the name is
             ' "Phone" and the alias length is (11 - 7) - 1 = 3, giving "Tel".
-            engLen = InStr(fullCol, "[")
-            If engLen > 0 Then
-                newCol(i) = fullCol.Substring(0, engLen - 1).Trim
-                rusLen = (fullCol.Length - engLen) - 1
-                nickCol(i) = fullCol.Substring(engLen, rusLen)
+            iStart = InStr(fullCol, "[")
+            If iStart > 0 Then
+                newCol(i) = fullCol.Substring(0, iStart - 1).Trim
+                iNickLen = (fullCol.Length - iStart) - 1
+                nickCol(i) = fullCol.Substring(iStart, iNickLen)
             Else
                 newCol(i) = fullCol
                 ' With no alias the alias equals the name, which is what LoadParams treats as "no
@@ -160,12 +159,8 @@ Public Class frmOptions
     End Sub
 
     Private Sub btnColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnColor.Click
-        Dim frmColor As Integer
-        Dim frmCol As System.Drawing.Color
-        frmColor = clrDlg.ShowDialog(Me)
-        If frmColor <> DialogResult.OK Then Exit Sub
-        frmCol = Me.clrDlg.Color
-        DG1.AlternatingBackColor = frmCol
+        If clrDlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        DG1.AlternatingBackColor = clrDlg.Color
     End Sub
 
     Private Sub cmbFont_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFont.SelectedIndexChanged
@@ -204,7 +199,6 @@ Public Class frmOptions
         Dim buffer As String
         Dim btmp, bOther As Boolean
         Dim i As Integer
-        i = Me.lstColumns.Items.Count
         For i = 0 To 18
             If Me.lstColumns.GetSelected(i) = True Then Exit For
         Next
