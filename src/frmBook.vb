@@ -61,7 +61,7 @@ Public Class frmBook
             If ds.Tables(0).TableName = "Book" Then
                 ' For Book, each column's width is looked up by its position in DBParam's column
                 ' list.
-                Dim A As Integer = CInt(DB.GetIndexByName(ds.Tables(0).Columns(iCol).ColumnName, False))
+                Dim A As Integer = DB.GetIndexByName(ds.Tables(0).Columns(iCol).ColumnName, False)
                 TextCol.Width = DB.GetColumnsWidth()(A)
             Else
                 ' Special uses fixed widths for its first three columns; any others keep the
@@ -137,10 +137,9 @@ Public Class frmBook
         Catch
             MessageBox.Show(Err.Description)
         Finally
-            ' A State above zero means the connection is not Closed, so only an open connection is
-            ' closed here.
+            ' Only an open connection is closed here.
             If cn Is Nothing = False Then
-                If cn.State > 0 Then
+                If cn.State > ConnectionState.Closed Then
                     cn.Close()
                 End If
             End If
@@ -179,7 +178,7 @@ Public Class frmBook
             MessageBox.Show(Err.Description)
         Finally
             If cn Is Nothing = False Then
-                If cn.State > 0 Then
+                If cn.State > ConnectionState.Closed Then
                     cn.Close()
                 End If
             End If
@@ -193,20 +192,17 @@ Public Class frmBook
     ''' </summary>
     Function SelectedRow() As Integer
         Dim a As Integer = 0
-        Dim iRowIsSelected As Integer
         For a = 0 To ds.Tables(0).Rows.Count - 1
             If DG1.IsSelected(a) = True Then
                 Return a
             End If
         Next
 
-        If a >= ds.Tables(0).Rows.Count Then Return -1
-        Return iRowIsSelected
+        Return -1
     End Function
 
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        Dim dt As DataTable = ds.Tables(0)
         Dim iCurrentRow As Integer
         iCurrentRow = SelectedRow()
 
@@ -256,7 +252,7 @@ Public Class frmBook
             MessageBox.Show(Err.Description)
         Finally
             If cn Is Nothing = False Then
-                If cn.State > 0 Then
+                If cn.State > ConnectionState.Closed Then
                     cn.Close()
                 End If
             End If
@@ -265,12 +261,10 @@ Public Class frmBook
     End Sub
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
 
-        Dim dt As DataTable = ds.Tables(0)
-
         Try
             ' The command builder made with the adapter supplies the insert, update and delete
             ' commands. Any error here falls through to the INSERT path below.
-            da.Update(dt)
+            da.Update(ds.Tables(0))
             DG1.SetDataBinding(ds, ds.Tables(0).TableName)
             DG1.CaptionText = ds.Tables(0).TableName
         Catch
@@ -338,7 +332,7 @@ Public Class frmBook
                 MessageBox.Show(Err.Description)
             Finally
                 If cn Is Nothing = False Then
-                    If cn.State > 0 Then
+                    If cn.State > ConnectionState.Closed Then
                         cn.Close()
                     End If
                 End If
@@ -461,7 +455,7 @@ Public Class frmBook
             MessageBox.Show(Err.Description)
         Finally
             If cn Is Nothing = False Then
-                If cn.State > 0 Then
+                If cn.State > ConnectionState.Closed Then
                     cn.Close()
                 End If
             End If
