@@ -45,6 +45,7 @@ Public Class frmBook
         ts1 = New DataGridTableStyle
         ts1.MappingName = ds.Tables(0).TableName
         DG1.Font = DB.GetFont()
+        DG1.AlternatingBackColor = DB.GetAlternateColor()
         ts1.AlternatingBackColor = DB.GetAlternateColor()
         Dim sCol As String
         cmbFind.Items.Clear()

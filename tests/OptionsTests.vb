@@ -57,7 +57,7 @@ Imports System.IO
         Application.DoEvents()
         Assert.AreEqual(14, f.DG1.Font.Size)
         Assert.AreEqual(FontStyle.Italic, f.DG1.Font.Style)
-        Assert.AreEqual(Color.Red.ToArgb(), f.DG1.TableStyles(0).AlternatingBackColor.ToArgb())
+        Assert.AreEqual(Color.Red.ToArgb(), f.DG1.AlternatingBackColor.ToArgb())
     End Sub
 
     <Test()> Public Sub ColumnsMoveUncheckAndTakeAliasesAndWidths()
